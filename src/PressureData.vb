@@ -1,14 +1,15 @@
-Imports System.ComponentModel
-
 ''' <summary>
 ''' The program's data, shared by the forms: the controller's readings, the set point and its
 ''' timers, the user command, the log file and auto run state, and the serial queues. The bound
-''' properties raise PropertyChanged, so the labels and the terminal follow them.
+''' properties raise their Changed events, which data bindings follow under Mono as under .NET,
+''' so the labels and the terminal show the data.
 ''' </summary>
 Public Class PressureData
-    Implements INotifyPropertyChanged
 
-    Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
+    Public Event PressureChanged As EventHandler
+    Public Event ValveAngleChanged As EventHandler
+    Public Event eMessageChanged As EventHandler
+    Public Event UserDataChanged As EventHandler
 
     Private PressureValue As Single
     Private ValveAngleValue As Single
@@ -45,7 +46,7 @@ Public Class PressureData
         End Get
         Set(ByVal value As Single)
             PressureValue = value
-            OnPropertyChanged("Pressure")
+            RaiseEvent PressureChanged(Me, EventArgs.Empty)
         End Set
     End Property
 
@@ -55,7 +56,7 @@ Public Class PressureData
         End Get
         Set(ByVal value As Single)
             ValveAngleValue = value
-            OnPropertyChanged("ValveAngle")
+            RaiseEvent ValveAngleChanged(Me, EventArgs.Empty)
         End Set
     End Property
 
@@ -65,7 +66,7 @@ Public Class PressureData
         End Get
         Set(ByVal value As String)
             eMessageValue = value
-            OnPropertyChanged("eMessage")
+            RaiseEvent eMessageChanged(Me, EventArgs.Empty)
         End Set
     End Property
 
@@ -75,7 +76,7 @@ Public Class PressureData
         End Get
         Set(ByVal value As String)
             UserDataValue = value
-            OnPropertyChanged("UserData")
+            RaiseEvent UserDataChanged(Me, EventArgs.Empty)
         End Set
     End Property
 
@@ -110,10 +111,6 @@ Public Class PressureData
                 eMessage = eMessage & RxString & vbCrLf
             End If
         Loop
-    End Sub
-
-    Private Sub OnPropertyChanged(ByVal name As String)
-        RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs(name))
     End Sub
 
 End Class

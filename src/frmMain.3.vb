@@ -756,7 +756,7 @@ Partial Public Class frmMain
         Else
             newSetPoint = pData.SlowPumpQueue.Dequeue
             pData.SetPoint = newSetPoint
-            pData.TxQueue.Enqueue(newSetPoint)
+            pData.TxQueue.Enqueue("S1" & newSetPoint)
         End If
 
     End Sub
