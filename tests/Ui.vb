@@ -96,8 +96,8 @@ Module Ui
     End Function
 
     ''' <summary>Calls one of the form's own event handlers, as its control or timer would.</summary>
-    Sub Raise(ByVal target As Object, ByVal handler As String)
-        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {Nothing, Nothing})
+    Sub Raise(ByVal target As Object, ByVal handler As String, Optional ByVal e As EventArgs = Nothing)
+        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {Nothing, e})
     End Sub
 
     ''' <summary>Pumps the message loop until the condition holds or the seconds run out.</summary>
@@ -134,17 +134,22 @@ Class DeviceLog
         End Using
     End Function
 
-    ''' <summary>Pumps the program's messages until the commands hold these lines in this order.</summary>
+    ''' <summary>
+    ''' Pumps the program's messages until these commands have arrived in this order, other
+    ''' commands between them or not; fails when they do not come.
+    ''' </summary>
     Function WaitFor(ParamArray expected As String()) As List(Of String)
-        WaitUntil(Function() Contains(Commands(), expected))
+        Dim arrived As Boolean = WaitUntil(Function() InOrder(Commands(), expected), 8)
+        Assert.True(arrived, "The controller received: " & String.Join(" ", Commands()))
         Return Commands()
     End Function
 
-    Shared Function Contains(ByVal commands As List(Of String), ByVal expected As String()) As Boolean
-        For i As Integer = 0 To commands.Count - expected.Length
-            If commands.Skip(i).Take(expected.Length).SequenceEqual(expected) Then Return True
+    Private Shared Function InOrder(ByVal commands As List(Of String), ByVal expected As String()) As Boolean
+        Dim found As Integer = 0
+        For Each command As String In commands
+            If found < expected.Length AndAlso command = expected(found) Then found += 1
         Next
-        Return False
+        Return found = expected.Length
     End Function
 
     ''' <summary>Chooses the controller's port in Configure > Com Port and opens it.</summary>
