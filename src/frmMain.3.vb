@@ -538,7 +538,7 @@ Partial Public Class frmMain
 
         ' Only the Minutes and Seconds components are shown, so time past an hour wraps. Worked
         ' example: 65,456 ms gives "1:05.46".
-        pData.ProcTime = String.Format("{0:0}:{1:00}.{2:0}", swProcTime.Elapsed.Minutes, swProcTime.Elapsed.Seconds, swProcTime.Elapsed.Milliseconds / 10)
+        pData.ProcTime = String.Format("{0:0}:{1:00}.{2:00}", swProcTime.Elapsed.Minutes, swProcTime.Elapsed.Seconds, swProcTime.Elapsed.Milliseconds / 10)
         lblProcesstime.Text = pData.ProcTime
         If swProcRange.IsRunning = True Then
             pData.RangeTime = String.Format("{0:#0}.{1:00}", swProcRange.Elapsed.Seconds, swProcRange.Elapsed.Milliseconds / 10)

@@ -19,6 +19,8 @@ Module Ui
     Public Messages As New List(Of String)
     ''' <summary>What the next file dialog gets typed into its file name box; Nothing cancels it.</summary>
     Public FileName As String
+    ''' <summary>What the user does in the next other modal dialog, such as frmProcTimer.</summary>
+    Public OnDialog As Action(Of Form)
 
     Sub Run(ByVal test As Action)
         If UiThread Is Nothing Then
@@ -31,6 +33,7 @@ Module Ui
         Work.Add(Sub()
                      Messages.Clear()
                      FileName = Nothing
+                     OnDialog = Nothing
                      Try
                          test()
                      Catch ex As Exception
@@ -67,6 +70,12 @@ Module Ui
                     controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
                     controls.OfType(Of Button).First(Function(b) b.Text.Contains("Save") Or b.Text.Contains("Open")).PerformClick()
                 End If
+            ElseIf f.Modal AndAlso OnDialog IsNot Nothing Then
+                ' Acted on from the dialog's own message loop, so that this timer can go on
+                ' answering the message boxes that the dialog shows.
+                Dim action As Action(Of Form) = OnDialog
+                OnDialog = Nothing
+                f.BeginInvoke(Sub() action(f))
             End If
         Next
     End Sub
