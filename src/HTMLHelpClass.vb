@@ -20,7 +20,7 @@ Public Class HTMLHelpClass
         ' Get the path and file name of the entry assembly
         Dim AppFileName As String = System.Environment.GetCommandLineArgs(0)
         Dim AppDirectory As String = IO.Path.GetDirectoryName(AppFileName)
-        Dim LocalHelpFileName As String = AppDirectory & "\" & FileName
+        Dim LocalHelpFileName As String = IO.Path.Combine(AppDirectory, FileName)
 
         Return LocalHelpFileName
     End Function
