@@ -30,6 +30,8 @@ Public Class ReceiveTests
             End Using
         Finally
             socat.Kill()
+            File.Delete(farEnd)
+            File.Delete("/dev/ttyUSB9")
         End Try
     End Sub
 
