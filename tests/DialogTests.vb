@@ -3,6 +3,7 @@ Public Class DialogTests
     <Fact>
     Public Sub ProcessTimerSavesTimeAndRangeAndRefusesZero()
         Run(Sub()
+                Dim port As String = Settings().Port1
                 Settings().SetPtTimer = 3000
                 Settings().ProcRange = 1.5
                 Settings().Save()
@@ -36,6 +37,8 @@ Public Class DialogTests
                            End Sub
                 main.ProcessTimerToolStripMenuItem.PerformClick()
                 Assert.Equal({"5", "5000", "2.5"}, shown)
+                ' Settings that the dialog did not touch keep their values through its saves.
+                Assert.Equal({"10", port}, {Settings().SP1, Settings().Port1})
                 Assert.Equal(5000, main.tmrSetPoint.Interval)
             End Sub)
     End Sub
