@@ -1,7 +1,10 @@
 ' Stand-in for the part of .NET's serial port that Mono lacks: Mono never raises
 ' SerialPort.DataReceived. This program starts PressureControl through its own entry point and,
 ' from one background thread, raises DataReceived on each open SerialPort of the open forms while
-' bytes are waiting, as .NET does, one raise at a time.
+' bytes are waiting, as .NET does, one raise at a time. It also stands in for two behaviours of
+' .NET's Windows Forms that Mono lacks: a binding built with formattingEnabled keeps its value while
+' the text does not parse (Mono drops that argument and throws), and an exception that a UI event
+' handler leaves shows the unhandled-exception dialog instead of ending the windows.
 Imports System.IO
 Imports System.IO.Ports
 Imports System.Reflection
@@ -16,7 +19,16 @@ Module SerialEvents
     Sub Main(ByVal args As String())
         Dim watcher As New Thread(AddressOf RaiseDataReceived) With {.IsBackground = True}
         watcher.Start()
+        AddHandler Application.ThreadException, AddressOf ShowThreadException
         Assembly.Load("PressureControl").EntryPoint.Invoke(Nothing, {args})
+    End Sub
+
+    Private Sub ShowThreadException(ByVal sender As Object, ByVal e As ThreadExceptionEventArgs)
+        If e.Exception.TargetSite IsNot Nothing AndAlso e.Exception.TargetSite.DeclaringType Is GetType(Binding) Then Return
+        If New ThreadExceptionDialog(e.Exception).ShowDialog() = DialogResult.Abort Then
+            Application.Exit()
+            Environment.Exit(0)
+        End If
     End Sub
 
     Private Sub RaiseDataReceived()
