@@ -113,9 +113,12 @@ Partial Public Class frmMain
             End If
 
             ' The workbook lives only in memory until SaveAs, so closing the form with a
-            ' spreadsheet log open is what writes it to disk.
+            ' spreadsheet log open is what writes it to disk. A text log's writer is closed, which
+            ' writes out its buffered rows.
             If pData.IsExcelFile Then
                 workbook.SaveAs(pData.LogFileName)
+            ElseIf objWriter IsNot Nothing Then
+                objWriter.Close()
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Form Closing")
@@ -427,7 +430,7 @@ Partial Public Class frmMain
             SheetNumber = SheetNumber + 1
             ' SheetNumber is raised before the check and sheets are named SheetNumber + 1.
             ' Starting from "Sheet 1", the first refusal comes after "Sheet 21" has been added.
-            If SheetNumber = 21 Then
+            If SheetNumber >= 21 Then
                 MsgBox("Maximum number of sheets reached.  Close file and start a new file")
                 Exit Sub
             End If

@@ -537,11 +537,11 @@ Partial Public Class frmMain
         End If
 
         ' Only the Minutes and Seconds components are shown, so time past an hour wraps. Worked
-        ' example: 65,456 ms gives "1:05.46".
-        pData.ProcTime = String.Format("{0:0}:{1:00}.{2:00}", swProcTime.Elapsed.Minutes, swProcTime.Elapsed.Seconds, swProcTime.Elapsed.Milliseconds / 10)
+        ' example: 65,456 ms gives "1:05.45"; hundredths are cut, not rounded.
+        pData.ProcTime = String.Format("{0:0}:{1:00}.{2:00}", swProcTime.Elapsed.Minutes, swProcTime.Elapsed.Seconds, swProcTime.Elapsed.Milliseconds \ 10)
         lblProcesstime.Text = pData.ProcTime
         If swProcRange.IsRunning = True Then
-            pData.RangeTime = String.Format("{0:#0}.{1:00}", swProcRange.Elapsed.Seconds, swProcRange.Elapsed.Milliseconds / 10)
+            pData.RangeTime = String.Format("{0:#0}.{1:00}", swProcRange.Elapsed.Seconds, swProcRange.Elapsed.Milliseconds \ 10)
             lblRangeTime.Text = pData.RangeTime
         End If
 
@@ -556,8 +556,9 @@ Partial Public Class frmMain
         tmrSetPoint.Stop()
         swProcRange.Stop()
         swProcTime.Stop()
-        ' Shows the full interval as the in-range time. For example, Interval 5000 gives "5.00".
-        pData.RangeTime = String.Format("{0:#0}.{1:00}", tmrSetPoint.Interval / 1000, 0)
+        ' Shows the full interval as the in-range time. For example, Interval 5000 gives "5.00"
+        ' and 2500 gives "2.50".
+        pData.RangeTime = String.Format("{0:#0}.{1:00}", tmrSetPoint.Interval \ 1000, (tmrSetPoint.Interval Mod 1000) \ 10)
         lblRangeTime.Text = pData.RangeTime
 
     End Sub
@@ -700,6 +701,7 @@ Partial Public Class frmMain
             tmrSlowPump.Start()
         Else
             tmrSlowPump.Enabled = False
+            pData.SlowPumpQueue.Clear()
             btnSlowPump.Text = "Start Slow Pump"
             txtTerminal.Text = txtTerminal.Text & "Slow Pump Aborted" & vbCrLf
         End If
@@ -756,7 +758,10 @@ Partial Public Class frmMain
         Else
             newSetPoint = pData.SlowPumpQueue.Dequeue
             pData.SetPoint = newSetPoint
+            ' Sent as a pressure set point, as the set point buttons send it.
+            pData.TxQueue.Enqueue("T11")
             pData.TxQueue.Enqueue("S1" & newSetPoint)
+            pData.TxQueue.Enqueue("D1")
         End If
 
     End Sub

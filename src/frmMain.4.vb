@@ -28,6 +28,7 @@ Partial Public Class frmMain
                 ' Stopping the timer here keeps commands from being queued after the setpoint
                 ' panel is back.
                 tmrAutoRun.Enabled = False
+                btnARstart.Text = "Start Auto Run"
                 pnlAutoRun.Enabled = False
                 pnlAutoRun.Visible = False
                 pnlSetPoints.Enabled = True
@@ -44,9 +45,9 @@ Partial Public Class frmMain
     '    to track the number of sets and run in continuous loop if configured
     Private Sub btnARstart_Click(sender As Object, e As EventArgs) Handles btnARstart.Click
         Try
-            ' This check comes before the stop branch. With an empty first command, the button
-            ' neither starts nor stops a running timer.
-            If txtARcmd1.Text = "" Then Exit Sub
+            ' With an empty first command, the button starts nothing but still stops a running
+            ' timer.
+            If txtARcmd1.Text = "" And tmrAutoRun.Enabled = False Then Exit Sub
 
             'If the timer is enabled then button function is to disable and reset, 
             'otherwise the button is to enable the timer
@@ -103,14 +104,13 @@ Partial Public Class frmMain
 
             SetLabelBackColor()
 
-            ' Last step. After it, a looping run waits for step 1's time, not this step's, before
-            ' starting over.
+            ' Last step. After it, a looping run waits for this step's time before starting over.
             If pData.ARstep = pData.ARcount Then
                 lblAR(pData.ARstep).BackColor = Color.Coral
                 pData.TxQueue.Enqueue(txtARcmd(pData.ARstep).Text)
                 If pData.ARcontinuos Then
-                    pData.ARstep = 1
                     tmrAutoRun.Interval = txtARtime(pData.ARstep).Text
+                    pData.ARstep = 1
                 Else
                     tmrAutoRun.Enabled = False
                     btnARstart.Text = "Start Auto Run"
@@ -120,12 +120,14 @@ Partial Public Class frmMain
                 pData.TxQueue.Enqueue(txtARcmd(pData.ARstep).Text)
                 ' Each step's time box is the wait in milliseconds after its command. It must be a
                 ' whole number above zero, or this throws after the command is queued and before
-                ' the step advances.
+                ' the step advances, and the run stops.
                 tmrAutoRun.Interval = txtARtime(pData.ARstep).Text
                 pData.ARstep = pData.ARstep + 1
             End If
 
         Catch ex As Exception
+            tmrAutoRun.Enabled = False
+            btnARstart.Text = "Start Auto Run"
             MessageBox.Show(ex.Message, "Auto Run Timer")
         End Try
 

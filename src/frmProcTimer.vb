@@ -28,15 +28,15 @@ Public Class frmProcTimer
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnOK.Click
 
-        ' CInt rounds to even, so 0.4 is rejected and 2.5 is saved as 2000 ms. Empty text throws
-        ' here.
-        If CInt(txtProcTime.Text) = 0 Then
+        ' Val reads the seconds with their fraction, so 2.5 is saved as 2500 ms. Empty text or a
+        ' lone decimal point reads as 0 and is refused.
+        If CInt(Val(txtProcTime.Text) * 1000) = 0 Then
             MsgBox("Process Time must be Greater than 0", MsgBoxStyle.Critical, "Zero Time Input")
             Exit Sub
         Else
             'convert seconds to milliseconds and save to settings
-            My.Settings.SetPtTimer = CInt(txtProcTime.Text) * 1000
-            My.Settings.ProcRange = txtProcRange.Text
+            My.Settings.SetPtTimer = CInt(Val(txtProcTime.Text) * 1000)
+            My.Settings.ProcRange = Val(txtProcRange.Text)
             My.Settings.Save()
             My.Settings.Reload()
         End If

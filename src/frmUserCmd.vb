@@ -8,6 +8,7 @@ Public Class frmUserCmd
         ' DataStart must lie within the spin box range 1 to 6, or this assignment throws.
         numDataStart.Value = My.Settings.DataStart
         txtDisLabel.Text = My.Settings.DataLabel
+        chkbx_UserCmd.Checked = My.Settings.UserCmdEnable
         chkbxUserCmdWrite.Checked = My.Settings.UserCmdLog
 
     End Sub

@@ -15,18 +15,20 @@ Public Class DialogTests
                                shown = {dialog.txtProcTime.Text, dialog.txtProcRange.Text}
                                dialog.txtProcTime.Text = "0"
                                dialog.btnOK.PerformClick()
+                               dialog.txtProcTime.Text = ""
+                               dialog.btnOK.PerformClick()
                                stayedOpen = dialog.Visible
-                               dialog.txtProcTime.Text = "7"
+                               dialog.txtProcTime.Text = "2.5"
                                dialog.txtProcRange.Text = "4"
                                dialog.btnOK.PerformClick()
                            End Sub
                 main.ProcessTimerToolStripMenuItem.PerformClick()
                 Assert.Equal({"3", "1.5"}, shown)
-                Assert.Equal({"Process Time must be Greater than 0"}, Messages)
+                Assert.Equal({"Process Time must be Greater than 0", "Process Time must be Greater than 0"}, Messages)
                 Assert.True(stayedOpen)
-                Assert.Equal(7000, Settings().SetPtTimer)
+                Assert.Equal(2500, Settings().SetPtTimer)
                 Assert.Equal(4.0F, Settings().ProcRange)
-                Assert.Equal(7000, main.tmrSetPoint.Interval)
+                Assert.Equal(2500, main.tmrSetPoint.Interval)
 
                 OnDialog = Sub(f As Form)
                                Dim dialog As frmProcTimer = CType(f, frmProcTimer)
@@ -86,9 +88,14 @@ Public Class DialogTests
     <Fact>
     Public Sub UserCommandDialogSetsThePanelThePollAndTheData()
         Run(Sub()
+                ' As on a new start: the dialog is new and the user command was enabled before.
+                Settings().UserCmdEnable = True
+                PressureControl.My.MyProject.Forms.frmUserCmd = Nothing
                 Dim main As frmMain = StartMain()
+                Dim enabledShown As Boolean
                 OnDialog = Sub(f As Form)
                                Dim dialog As frmUserCmd = CType(f, frmUserCmd)
+                               enabledShown = dialog.chkbx_UserCmd.Checked
                                dialog.txt_APC_Cmd.Text = "UC7"
                                dialog.txt_APC_Res.Text = "UR"
                                dialog.numDataStart.Value = 4
@@ -98,6 +105,7 @@ Public Class DialogTests
                                dialog.btnExit.PerformClick()
                            End Sub
                 main.UserCommandToolStripMenuItem.PerformClick()
+                Assert.True(enabledShown)
                 Assert.Equal({"UC7", "UR", "4", "Torr", "True", "True"},
                              {Settings().APCcmd, Settings().APCresp, CStr(Settings().DataStart), Settings().DataLabel, CStr(Settings().UserCmdEnable), CStr(Settings().UserCmdLog)})
                 Assert.True(main.pnlUserCmd.Visible)

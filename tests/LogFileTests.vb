@@ -79,6 +79,13 @@ Public Class LogFileTests
                 Dim lines As String() = File.ReadAllLines(FileName)
                 Assert.True(Date.TryParse(lines(0), Nothing))
                 Assert.Equal({"Seconds,Pressure,Valve Pos,Set Point", "0.1,12.5,60,30", "0.2,12.5,60,30"}, lines.Skip(1))
+
+                ' Closing the program with a text log open writes out its rows.
+                FileName = LogPath("pressure-open.txt")
+                main.TextToolStripMenuItem.PerformClick()
+                LogRows(main, 1)
+                main.Close()
+                Assert.Equal("0.1,12.5,60,30", File.ReadAllLines(FileName).Last())
                 Assert.Empty(Messages)
             End Sub)
     End Sub

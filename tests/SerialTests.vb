@@ -159,6 +159,14 @@ Public Class SerialTests
                 main.btnARstart.PerformClick()
                 Assert.False(main.tmrAutoRun.Enabled)
 
+                ' A time that is not a number stops the run with one error box.
+                main.txtARtime1.Text = ""
+                main.btnARstart.PerformClick()
+                Assert.True(WaitUntil(Function() Not main.tmrAutoRun.Enabled And Messages.Count > 0))
+                Assert.Equal("Start Auto Run", main.btnARstart.Text)
+                Assert.Single(Messages)
+                Messages.Clear()
+
                 ' An empty first command starts nothing.
                 main.txtARcmd1.Text = ""
                 main.btnARstart.PerformClick()
@@ -180,7 +188,7 @@ Public Class SerialTests
                 main.spEnableToolStripMenuItem.PerformClick()
                 main.btnSlowPump.PerformClick()
                 Assert.Equal("Stop Slow Pump", main.btnSlowPump.Text)
-                device.WaitFor("S147.5", "S145", "S142.5", "S140")
+                device.WaitFor("T11", "S147.5", "D1", "S145", "S142.5", "T11", "S140", "D1")
                 WaitUntil(Function() main.txtTerminal.Text.Contains("Slow Pump Completed"))
                 Assert.EndsWith("Slow Pump Completed" & vbCrLf, main.txtTerminal.Text)
                 Assert.Equal(40.0F, main.pData.SetPoint)
@@ -190,6 +198,7 @@ Public Class SerialTests
                 main.btnSlowPump.PerformClick()
                 Assert.False(main.tmrSlowPump.Enabled)
                 Assert.EndsWith("Slow Pump Aborted" & vbCrLf, main.txtTerminal.Text)
+                Assert.Empty(main.pData.SlowPumpQueue)
             End Sub)
     End Sub
 
