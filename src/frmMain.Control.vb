@@ -25,23 +25,23 @@ Partial Public Class frmMain
             ' Round-robin poll, one item per tick: R5, then R6, then UserCommand only while
             ' UserCommandEnable is set. Anything queued by buttons or the terminal goes out in the
             ' same flush below.
-            Select Case a
+            Select Case PollStep
                 Case 0
                     pData.TxQueue.Enqueue("R5")
-                    a = 1
+                    PollStep = 1
                     Exit Select
                 Case 1
                     pData.TxQueue.Enqueue("R6")
                     'increment
                     If pData.UserCommandEnable = True Then
-                        a = 2
+                        PollStep = 2
                     Else
-                        a = 0
+                        PollStep = 0
                     End If
                     Exit Select
                 Case 2
                     pData.TxQueue.Enqueue(pData.UserCommand)
-                    a = 0
+                    PollStep = 0
                     Exit Select
             End Select
             pData.StartParse = True
@@ -79,9 +79,9 @@ Partial Public Class frmMain
     End Sub
     Private Sub InitializeChart()
 
-        Dim pResistLineSeries As New Series.PointLineSeries(LightningChartBasic1, LightningChartBasic1.YAxes(0))
+        Dim pSetPointLineSeries As New Series.PointLineSeries(LightningChartBasic1, LightningChartBasic1.YAxes(0))
         Dim pValveLineSeries As New Series.PointLineSeries(LightningChartBasic1, LightningChartBasic1.YAxes(1))
-        Dim pSetPointSeries As New Series.PointLineSeries(LightningChartBasic1, LightningChartBasic1.YAxes(0))
+        Dim pPressureLineSeries As New Series.PointLineSeries(LightningChartBasic1, LightningChartBasic1.YAxes(0))
         Dim pMaxLineSeries As New Series.PointLineSeries(LightningChartBasic1, LightningChartBasic1.YAxes(0))
         Dim pMinLineSeries As New Series.PointLineSeries(LightningChartBasic1, LightningChartBasic1.YAxes(0))
         Dim sbandValue As New Series.Band(LightningChartBasic1, LightningChartBasic1.YAxes(0))
@@ -94,11 +94,11 @@ Partial Public Class frmMain
             ' Old points are never dropped, so every series grows for the whole session.
             LightningChartBasic1.DropOldSeriesData = False
             ' Add empty PointLine Series.
-            LightningChartBasic1.PointLineSeries.Add(pResistLineSeries)
+            LightningChartBasic1.PointLineSeries.Add(pSetPointLineSeries)
             ' tmrGraphSpeed_Tick addresses series by index: 0 gets the set point, 1 the valve
             ' angle, 2 the pressure, 3 and 4 the max and min limits. Keep this add order.
             LightningChartBasic1.PointLineSeries.Add(pValveLineSeries)
-            LightningChartBasic1.PointLineSeries.Add(pSetPointSeries)
+            LightningChartBasic1.PointLineSeries.Add(pPressureLineSeries)
             LightningChartBasic1.PointLineSeries.Add(pMaxLineSeries)
             LightningChartBasic1.PointLineSeries.Add(pMinLineSeries)
             LightningChartBasic1.Bands.Add(sbandValue)
@@ -128,7 +128,7 @@ Partial Public Class frmMain
             LightningChartBasic1.PointLineSeries(3).LineStyle.Width = 1.0F
             LightningChartBasic1.PointLineSeries(4).LineStyle.Width = 1.0F
 
-            pResistLineSeries.PointsVisible = False
+            pSetPointLineSeries.PointsVisible = False
 
             LightningChartBasic1.EndUpdate()
 
@@ -244,7 +244,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub vscrbSetPoint_Scroll_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles vscrbSetPoint.Scroll
+    Private Sub vscrbSetPoint_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles vscrbSetPoint.Scroll
         Try
 
             pData.setpointRange = vscrbSetPoint.Value
@@ -266,7 +266,7 @@ Partial Public Class frmMain
             End If
 
             ' FileTime advances 0.1 per tick on its own count, separate from the chart X.
-            FileTime = Convert.ToDecimal(Convert.ToDouble(FileTime) + 0.1)
+            FileTime = FileTime + 0.1D
 
             ' Excel columns are time, pressure, valve angle and set point, then max, min, process
             ' time and range time when the set-point timer is on. User data goes last, in column 9
@@ -416,7 +416,7 @@ Partial Public Class frmMain
     ''' nArrayIndex at 15 and SPstring empty, so the valve branch is taken, Convert.ToSingle throws
     ''' and the catch shows the message.
     ''' </summary>
-    Private Sub SetPoint_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbVSP4.Click, rbVSP3.Click, rbVSP2.Click, rbVSP1.Click, rbPSP8.Click, rbPSP7.Click, rbPSP6.Click, rbPSP5.Click, rbPSP4.Click, rbPSP3.Click, rbPSP2.Click, rbPSP1.Click, rbVSP5.Click, rbPSP10.Click, rbPSP9.Click
+    Private Sub SetPoint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbVSP4.Click, rbVSP3.Click, rbVSP2.Click, rbVSP1.Click, rbPSP8.Click, rbPSP7.Click, rbPSP6.Click, rbPSP5.Click, rbPSP4.Click, rbPSP3.Click, rbPSP2.Click, rbPSP1.Click, rbVSP5.Click, rbPSP10.Click, rbPSP9.Click
         Try
 
             Dim SPstring As String = ""
@@ -675,7 +675,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub EnableToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spEnableToolStripMenuItem.Click
+    Private Sub spEnableToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spEnableToolStripMenuItem.Click
         ' Slow pump mode and the manual set-point panel are shown one at a time, never both.
         If spEnableToolStripMenuItem.Checked = True Then
             spEnableToolStripMenuItem.Checked = False

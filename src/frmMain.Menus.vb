@@ -142,15 +142,12 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub SetSize()
-        Dim main As Integer
-
         Try
-            main = Width
             SplitContainer1.Location = New Point(System.Convert.ToInt32(Me.Width / 2 - SplitContainer1.Width / 2))
 
             ' Above 1100 pixels the chart scales with the form. At or below it the chart width is
             ' fixed at 999 and the panels sit a little higher.
-            If main > 1100 Then
+            If Me.Width > 1100 Then
                 LightningChartBasic1.BeginUpdate()
                 ' For example, a 1400 wide form gives a chart about 1381 wide.
                 LightningChartBasic1.Width = Me.Width / 1.014
@@ -236,8 +233,7 @@ Partial Public Class frmMain
         Try
             ' Setting PortName while the port is open throws. The message box reports it and the
             ' open port keeps its name.
-            Dim x As String = cboxPorts.SelectedItem
-            SerialPort1.PortName = x
+            SerialPort1.PortName = cboxPorts.SelectedItem
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Select Com Port")
         End Try
@@ -358,11 +354,9 @@ Partial Public Class frmMain
             SaveFileDialog1.Title = "Start a Open Office Calc File"
             SaveFileDialog1.Filter = "Calc Worksheet File|*.xlsx"
             SaveFileDialog1.FileName = ""
-            ' A result of 1 is DialogResult.OK. Any other result unchecks the menu item and leaves
-            ' the current log state alone.
-            Dim result As Integer = SaveFileDialog1.ShowDialog
-
-            If result = 1 Then
+            ' Any result other than OK unchecks the menu item and leaves the current log state
+            ' alone.
+            If SaveFileDialog1.ShowDialog = DialogResult.OK Then
                 pData.LogFileName = SaveFileDialog1.FileName
                 ToolStripStatusLabel2.Text = "Log File: " & SaveFileDialog1.FileName
                 StartLogFileToolStripMenuItem.Enabled = True
@@ -390,7 +384,7 @@ Partial Public Class frmMain
                 ws.Column("A").Style.NumberFormat.SetFormat("0.0")
 
                 ' Add the date
-                ws.Cell(1, 1).Style.NumberFormat.NumberFormatId = 15
+                ws.Cell(1, 1).Style.NumberFormat.NumberFormatId = XLPredefinedFormat.DateTime.DayMonthAbbrYear2WithDashes
                 ws.Cell(1, 1).Value = DateTime.Now.Date
 
                 ' Add the time
@@ -449,7 +443,7 @@ Partial Public Class frmMain
             ws.Column("A").Style.NumberFormat.SetFormat("0.0")
 
             ' Add the date
-            ws.Cell(1, 1).Style.NumberFormat.NumberFormatId = 15
+            ws.Cell(1, 1).Style.NumberFormat.NumberFormatId = XLPredefinedFormat.DateTime.DayMonthAbbrYear2WithDashes
             ws.Cell(1, 1).Value = DateTime.Now.Date
 
             ' Add the time
@@ -488,9 +482,8 @@ Partial Public Class frmMain
             SaveFileDialog1.Filter = "Text File|*.txt"
             SaveFileDialog1.FileName = ""
             SaveFileDialog1.InitialDirectory = My.Settings.LastDirectory
-            Dim result As Integer = SaveFileDialog1.ShowDialog
 
-            If result = 1 Then
+            If SaveFileDialog1.ShowDialog = DialogResult.OK Then
 
                 ' Passing only a path makes StreamWriter overwrite any existing file rather than
                 ' append to it.

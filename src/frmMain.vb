@@ -41,7 +41,7 @@ Partial Class frmMain
     ''' way Double sums do.
     ''' </summary>
     Dim FileTime As Decimal             'time stamp for file
-    Dim a As Integer                    'poll step: 0 R5, 1 R6, 2 user command
+    Dim PollStep As Integer             'poll step: 0 R5, 1 R6, 2 user command
     '---------------------Excel Declarations----------------------
     Dim workbook As ClosedXML.Excel.XLWorkbook
     ''' <summary>

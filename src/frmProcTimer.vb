@@ -26,7 +26,7 @@ Public Class frmProcTimer
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnOK.Click
+    Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
 
         ' Val reads the seconds with their fraction, so 2.5 is saved as 2500 ms. Empty text or a
         ' lone decimal point reads as 0 and is refused.

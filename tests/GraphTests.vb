@@ -88,20 +88,20 @@ Public Class GraphTests
                 Dim pressureAxis As Axes.AxisY = main.LightningChartBasic1.YAxes(0)
                 main.pData.SetPoint = 42.6
                 main.vscrbSetPoint.Value = 5
-                Raise(main, "vscrbSetPoint_Scroll_1")
+                Raise(main, "vscrbSetPoint_Scroll")
                 Assert.Equal("5", main.lblScrlValue.Text)
                 main.btnGraphSize.PerformClick()
                 Assert.Equal("View Full Scale", main.btnGraphSize.Text)
                 Assert.Equal({38.0, 48.0, "0.0"}, {pressureAxis.Minimum, pressureAxis.Maximum, pressureAxis.LabelsFormat})
 
                 main.vscrbSetPoint.Value = 9
-                Raise(main, "vscrbSetPoint_Scroll_1")
+                Raise(main, "vscrbSetPoint_Scroll")
                 Assert.Equal({34.0, 52.0, "0"}, {pressureAxis.Minimum, pressureAxis.Maximum, pressureAxis.LabelsFormat})
                 main.pData.SetPoint = 100
-                Raise(main, "vscrbSetPoint_Scroll_1")
+                Raise(main, "vscrbSetPoint_Scroll")
                 Assert.Equal(105, pressureAxis.Maximum)
                 main.pData.SetPoint = 3
-                Raise(main, "vscrbSetPoint_Scroll_1")
+                Raise(main, "vscrbSetPoint_Scroll")
                 Assert.Equal(-1, pressureAxis.Minimum)
 
                 main.btnGraphSize.PerformClick()
